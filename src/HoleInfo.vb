@@ -1,0 +1,2 @@
+Public Class HoleInfo
+End Class
