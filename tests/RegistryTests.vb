@@ -9,8 +9,7 @@ Public Class RegistryTests
     <Fact>
     Public Sub GetGpsPortReadsTheValueAndGivesNothingWhenItIsAbsent()
         Dim hklm As RegistryKey = Registry.LocalMachine
-        ' The topmost key this test creates, if any, is removed again at its end.
-        Dim created As String = If(hklm.OpenSubKey("Software") Is Nothing, "Software", If(hklm.OpenSubKey("Software\ZendeLor") Is Nothing, "Software\ZendeLor", Nothing))
+        Dim vendorExisted As Boolean = hklm.OpenSubKey("Software\ZendeLor") IsNot Nothing
         Dim oldPort As Object = Module1.getgpsport()
         Try
             Dim key As RegistryKey = hklm.CreateSubKey(KeyName)
@@ -24,7 +23,7 @@ Public Class RegistryTests
             Assert.Null(Module1.getgpsport())
         Finally
             If oldPort IsNot Nothing Then hklm.CreateSubKey(KeyName).SetValue("GPSPort", oldPort)
-            If created IsNot Nothing Then hklm.DeleteSubKeyTree(created, False)
+            If Not vendorExisted Then hklm.DeleteSubKeyTree("Software\ZendeLor", False)
             hklm.Flush()
         End Try
     End Sub
