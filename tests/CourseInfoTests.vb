@@ -3,8 +3,8 @@ Imports Course_Mapper
 
 Public Class CourseInfoTests
 
-    ' The columns the insert names, in the order of the boxes txt1 to txt16.
-    Private ReadOnly Columns As String() = {"name", "address1", "city", "state", "zip", "mens_rating", "mens_slope", "ladies_rating", "ladies_slope", "holes", "mens_par9", "mens_par", "ladies_par9", "ladies_par", "dress_code", "course_type"}
+    ' The column each box, txt1 to txt16, is saved in: slope is the left box of each Slope/Rating pair.
+    Private ReadOnly Columns As String() = {"name", "address1", "city", "state", "zip", "mens_slope", "mens_rating", "ladies_slope", "ladies_rating", "holes", "mens_par9", "mens_par", "ladies_par9", "ladies_par", "dress_code", "course_type"}
 
     <Fact>
     Public Sub StartShowsCourseInfoAndNextSavesTheCourseAndOpensHoleInfo()
