@@ -31,8 +31,9 @@ Module Module1
     Public Function getgpsport()
         Dim hkeyScrollZones As RegistryKey
         Dim gpsport
-        hkeyScrollZones = Registry.LocalMachine.OpenSubKey("Software\\ZendeLor\\Pocket Golf Pro", True)
+        hkeyScrollZones = Registry.LocalMachine.OpenSubKey("Software\ZendeLor\Pocket Golf Pro", True)
         If Not hkeyScrollZones Is Nothing AndAlso hkeyScrollZones.GetValue("GPSPort") <> Nothing Then gpsport = hkeyScrollZones.GetValue("GPSPort")
+        If Not hkeyScrollZones Is Nothing Then hkeyScrollZones.Close()
         getgpsport = gpsport
     End Function
 

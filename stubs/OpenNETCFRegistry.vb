@@ -24,6 +24,10 @@ Namespace OpenNETCF.Win32
         Public Function GetValue(ByVal name As String) As Object
             Return _key.GetValue(name)
         End Function
+
+        Public Sub Close()
+            _key.Close()
+        End Sub
     End Class
 
 End Namespace

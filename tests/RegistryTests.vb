@@ -3,8 +3,7 @@ Imports Microsoft.Win32
 
 Public Class RegistryTests
 
-    ' Named as Module1 names it, so this test and getgpsport share Mono's cached key.
-    Private Const KeyName As String = "Software\\ZendeLor\\Pocket Golf Pro"
+    Private Const KeyName As String = "Software\ZendeLor\Pocket Golf Pro"
 
     <Fact>
     Public Sub GetGpsPortReadsTheValueAndGivesNothingWhenItIsAbsent()
@@ -12,12 +11,15 @@ Public Class RegistryTests
         Dim vendorExisted As Boolean = hklm.OpenSubKey("Software\ZendeLor") IsNot Nothing
         Dim oldPort As Object = Module1.getgpsport()
         Try
-            Dim key As RegistryKey = hklm.CreateSubKey(KeyName)
-            key.SetValue("GPSPort", "COM4:")
-            key.Flush()
+            ' Each key is closed (and so saved) before getgpsport reads: in one process Mono shares one
+            ' handle between open keys of the same name, and getgpsport's Close drops it.
+            Using key As RegistryKey = hklm.CreateSubKey(KeyName)
+                key.SetValue("GPSPort", "COM4:")
+            End Using
             Assert.Equal("COM4:", Module1.getgpsport())
-            key.DeleteValue("GPSPort")
-            key.Flush()
+            Using key As RegistryKey = hklm.OpenSubKey(KeyName, True)
+                key.DeleteValue("GPSPort")
+            End Using
             Assert.Null(Module1.getgpsport())
             hklm.DeleteSubKeyTree(KeyName)
             Assert.Null(Module1.getgpsport())
