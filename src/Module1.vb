@@ -29,11 +29,11 @@ Module Module1
     ''' an unset port.
     ''' </summary>
     Public Function getgpsport()
-        Dim hkeyScrollZones As RegistryKey
+        Dim hkeySettings As RegistryKey
         Dim gpsport
-        hkeyScrollZones = Registry.LocalMachine.OpenSubKey("Software\ZendeLor\Pocket Golf Pro", True)
-        If Not hkeyScrollZones Is Nothing AndAlso hkeyScrollZones.GetValue("GPSPort") <> Nothing Then gpsport = hkeyScrollZones.GetValue("GPSPort")
-        If Not hkeyScrollZones Is Nothing Then hkeyScrollZones.Close()
+        hkeySettings = Registry.LocalMachine.OpenSubKey("Software\ZendeLor\Pocket Golf Pro", True)
+        If Not hkeySettings Is Nothing AndAlso hkeySettings.GetValue("GPSPort") <> Nothing Then gpsport = hkeySettings.GetValue("GPSPort")
+        If Not hkeySettings Is Nothing Then hkeySettings.Close()
         getgpsport = gpsport
     End Function
 
