@@ -27,7 +27,6 @@ Partial Class CourseInfo
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 
         MyBase.Dispose(disposing)
-        Return
 
 
     End Sub

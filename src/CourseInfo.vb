@@ -75,7 +75,7 @@ Public Class CourseInfo
 
         Dim inEx As System.Exception = e.InnerException
         If Nothing IsNot inEx Then
-            MessageBox.Show(("Inner Exception: " + inEx.ToString()))
+            MessageBox.Show("Inner Exception: " + inEx.ToString())
         End If
 
         For Each err In errs
